@@ -1,0 +1,67 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents picWrist As System.Windows.Forms.PictureBox
+    Friend WithEvents picTabard As System.Windows.Forms.PictureBox
+    Friend WithEvents picHead As System.Windows.Forms.PictureBox
+    Friend WithEvents picShirt As System.Windows.Forms.PictureBox
+    Friend WithEvents picNeck As System.Windows.Forms.PictureBox
+    Friend WithEvents picChest As System.Windows.Forms.PictureBox
+    Friend WithEvents picRanged As System.Windows.Forms.PictureBox
+    Friend WithEvents picBack As System.Windows.Forms.PictureBox
+    Friend WithEvents picOffHand As System.Windows.Forms.PictureBox
+    Friend WithEvents picMainHand As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents picShoulder As System.Windows.Forms.PictureBox
+    Friend WithEvents picWaist As System.Windows.Forms.PictureBox
+    Friend WithEvents picLegs As System.Windows.Forms.PictureBox
+    Friend WithEvents picTrinket2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picHand As System.Windows.Forms.PictureBox
+    Friend WithEvents picTrinket1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picFeet As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinger2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinger1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnGo As System.Windows.Forms.Button
+    Friend WithEvents comboEU As System.Windows.Forms.ComboBox
+    Friend WithEvents comboUSA As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblArmor As System.Windows.Forms.Label
+    Friend WithEvents lblSpirit As System.Windows.Forms.Label
+    Friend WithEvents lblIntellect As System.Windows.Forms.Label
+    Friend WithEvents lblStamina As System.Windows.Forms.Label
+    Friend WithEvents lblAgility As System.Windows.Forms.Label
+    Friend WithEvents lblStrength As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents lblLevel As System.Windows.Forms.Label
+    Friend WithEvents lblSpell As System.Windows.Forms.Label
+    Friend WithEvents lblHealth As System.Windows.Forms.Label
+    Friend WithEvents picClass As System.Windows.Forms.PictureBox
+    Friend WithEvents picRace As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGuild As System.Windows.Forms.Label
+    Friend WithEvents lnkinfo As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tslblOperation As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents comboRegion As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+
+End Class
