@@ -255,6 +255,8 @@ namespace WoWArmoryParser
             // refers to.
             reader.XmlResolver = null;
             var bop = XElement.Load(reader);
+            // Closing the reader closes the response, which frees its connection for the next page.
+            reader.Close();
             return bop;
         }
 
