@@ -218,8 +218,6 @@ Public Class Form1
             Me.ProgressBar1.Value = Val(character.Level)
             Me.lblGuild.Text = "Guild: " & character.GuildName
 
-            Me.ProgressBar1.Value = character.AchievementPoints
-
             Me.SaveFileToolStripMenuItem.Enabled = True
             System.Windows.Forms.Application.DoEvents()
         Catch
@@ -542,11 +540,11 @@ Public Class Form1
     End Sub
 
     Private Sub LicenseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LicenseToolStripMenuItem.Click
-        Form2.Show()
+        Form5.Show()
     End Sub
 
     Private Sub ThanksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThanksToolStripMenuItem.Click
-        Form3.Show()
+        Form4.Show()
     End Sub
 
     ''' <summary>
