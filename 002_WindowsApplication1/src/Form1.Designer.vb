@@ -453,6 +453,7 @@ Partial Class Form1
         Me.picClass.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picClass.TabIndex = 135
         Me.picClass.TabStop = False
+        Me.picClass.WaitOnLoad = True
         '
         'picRace
         '
@@ -466,6 +467,7 @@ Partial Class Form1
         Me.picRace.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picRace.TabIndex = 134
         Me.picRace.TabStop = False
+        Me.picRace.WaitOnLoad = True
         '
         'lblGuild
         '
@@ -519,6 +521,7 @@ Partial Class Form1
         Me.picArmor.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picArmor.TabIndex = 149
         Me.picArmor.TabStop = False
+        Me.picArmor.WaitOnLoad = True
         '
         'Label11
         '

@@ -13,6 +13,7 @@ Public NotInheritable Class Viewer
     Private Shared _invoker As Control
     Private Shared ReadOnly _start As New AutoResetEvent(False)
     Private Shared ReadOnly _ended As New ManualResetEvent(True)
+    Private Shared _failure As Exception
     Public ReadOnly Main As Form
 
     Public Sub New(ByVal program As Assembly)
@@ -24,7 +25,11 @@ Public NotInheritable Class Viewer
                                      ready.Set()
                                      Do
                                          _start.WaitOne()
-                                         _program.Invoke(Nothing, New Object() {New String() {}})
+                                         Try
+                                             _program.Invoke(Nothing, New Object() {New String() {}})
+                                         Catch ex As TargetInvocationException
+                                             _failure = ex.InnerException
+                                         End Try
                                          _ended.Set()
                                      Loop
                                  End Sub)
@@ -42,12 +47,21 @@ Public NotInheritable Class Viewer
 
     ''' <summary>Waits until a window of that name is shown.</summary>
     Public Function Window(ByVal name As String) As Form
-        For i As Integer = 1 To 400
-            Dim shown As Form = OpenWindows().FirstOrDefault(Function(f) f.Name = name AndAlso f.Visible)
+        Return Window(Function(f) f.Name = name)
+    End Function
+
+    ''' <summary>Waits until a modal window, such as a file dialog or a message box, is shown.</summary>
+    Public Function Dialog() As Form
+        Return Window(Function(f) f.Modal)
+    End Function
+
+    Private Function Window(ByVal wanted As Func(Of Form, Boolean)) As Form
+        For i As Integer = 1 To 200
+            Dim shown As Form = OpenWindows().FirstOrDefault(Function(f) f.Visible AndAlso wanted(f))
             If shown IsNot Nothing Then Return shown
             Thread.Sleep(50)
         Next
-        Throw New TimeoutException("no window " & name)
+        Throw New TimeoutException("the window was not shown")
     End Function
 
     Public Function OpenWindows() As Form()
@@ -69,13 +83,20 @@ Public NotInheritable Class Viewer
     End Sub
 
     Private Sub Pause()
-        Thread.Sleep(300)
+        If _ended.WaitOne(300) Then Return
         _invoker.Invoke(New Action(Sub() Application.DoEvents()))
     End Sub
 
-    ''' <summary>Types into the focused control of the active window, as a user would.</summary>
-    Public Sub Type(ByVal keys As String)
-        _invoker.Invoke(New Action(Sub() SendKeys.SendWait(keys)))
+    ''' <summary>
+    ''' Answers a dialog as a user would: types the text into its focused box, if any, and presses
+    ''' its button of that caption. (Under Xvfb with no window manager the dialog never becomes the
+    ''' active window, so keys sent to it would go astray.)
+    ''' </summary>
+    Public Sub Answer(ByVal dialog As Form, ByVal text As String, ByVal button As String)
+        Run(Sub()
+                If text IsNot Nothing Then dialog.ActiveControl.Text = text
+                dialog.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+            End Sub)
     End Sub
 
     ''' <summary>Whether the program has ended.</summary>
@@ -85,8 +106,16 @@ Public NotInheritable Class Viewer
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not _ended.WaitOne(0) Then
+            _invoker.Invoke(New Action(Sub()
+                                           For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                               open.Close()
+                                           Next
+                                       End Sub))
             _invoker.Invoke(New Action(Sub() Application.Exit()))
             _ended.WaitOne(10000)
         End If
+        Dim failure As Exception = _failure
+        _failure = Nothing
+        If failure IsNot Nothing Then Throw New InvalidOperationException("the program failed", failure)
     End Sub
 End Class
