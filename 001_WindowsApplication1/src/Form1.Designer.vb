@@ -389,6 +389,7 @@ Partial Class Form1
         Me.picRace.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picRace.TabIndex = 11
         Me.picRace.TabStop = False
+        Me.picRace.WaitOnLoad = True
         '
         'Label3
         '
@@ -418,6 +419,7 @@ Partial Class Form1
         Me.picClass.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picClass.TabIndex = 14
         Me.picClass.TabStop = False
+        Me.picClass.WaitOnLoad = True
         '
         'Label4
         '
@@ -437,6 +439,7 @@ Partial Class Form1
         Me.picAlliance.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picAlliance.TabIndex = 16
         Me.picAlliance.TabStop = False
+        Me.picAlliance.WaitOnLoad = True
         Me.picAlliance.Visible = False
         '
         'picHorde
@@ -448,6 +451,7 @@ Partial Class Form1
         Me.picHorde.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picHorde.TabIndex = 17
         Me.picHorde.TabStop = False
+        Me.picHorde.WaitOnLoad = True
         Me.picHorde.Visible = False
         '
         'lblLevel
@@ -666,6 +670,7 @@ Partial Class Form1
         Me.picHead.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picHead.TabIndex = 38
         Me.picHead.TabStop = False
+        Me.picHead.WaitOnLoad = True
         '
         'picNeck
         '
@@ -676,6 +681,7 @@ Partial Class Form1
         Me.picNeck.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picNeck.TabIndex = 39
         Me.picNeck.TabStop = False
+        Me.picNeck.WaitOnLoad = True
         '
         'picShoulder
         '
@@ -686,6 +692,7 @@ Partial Class Form1
         Me.picShoulder.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picShoulder.TabIndex = 40
         Me.picShoulder.TabStop = False
+        Me.picShoulder.WaitOnLoad = True
         '
         'picBack
         '
@@ -696,6 +703,7 @@ Partial Class Form1
         Me.picBack.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picBack.TabIndex = 41
         Me.picBack.TabStop = False
+        Me.picBack.WaitOnLoad = True
         '
         'picChest
         '
@@ -706,6 +714,7 @@ Partial Class Form1
         Me.picChest.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picChest.TabIndex = 42
         Me.picChest.TabStop = False
+        Me.picChest.WaitOnLoad = True
         '
         'picShirt
         '
@@ -716,6 +725,7 @@ Partial Class Form1
         Me.picShirt.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picShirt.TabIndex = 43
         Me.picShirt.TabStop = False
+        Me.picShirt.WaitOnLoad = True
         '
         'picTabard
         '
@@ -726,6 +736,7 @@ Partial Class Form1
         Me.picTabard.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picTabard.TabIndex = 44
         Me.picTabard.TabStop = False
+        Me.picTabard.WaitOnLoad = True
         '
         'picWrist
         '
@@ -736,6 +747,7 @@ Partial Class Form1
         Me.picWrist.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picWrist.TabIndex = 45
         Me.picWrist.TabStop = False
+        Me.picWrist.WaitOnLoad = True
         '
         'picHand
         '
@@ -746,6 +758,7 @@ Partial Class Form1
         Me.picHand.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picHand.TabIndex = 46
         Me.picHand.TabStop = False
+        Me.picHand.WaitOnLoad = True
         '
         'picWaist
         '
@@ -756,6 +769,7 @@ Partial Class Form1
         Me.picWaist.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picWaist.TabIndex = 47
         Me.picWaist.TabStop = False
+        Me.picWaist.WaitOnLoad = True
         '
         'picLegs
         '
@@ -766,6 +780,7 @@ Partial Class Form1
         Me.picLegs.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picLegs.TabIndex = 48
         Me.picLegs.TabStop = False
+        Me.picLegs.WaitOnLoad = True
         '
         'picFeet
         '
@@ -776,6 +791,7 @@ Partial Class Form1
         Me.picFeet.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picFeet.TabIndex = 49
         Me.picFeet.TabStop = False
+        Me.picFeet.WaitOnLoad = True
         '
         'picFinger1
         '
@@ -786,6 +802,7 @@ Partial Class Form1
         Me.picFinger1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picFinger1.TabIndex = 50
         Me.picFinger1.TabStop = False
+        Me.picFinger1.WaitOnLoad = True
         '
         'picFinger2
         '
@@ -796,6 +813,7 @@ Partial Class Form1
         Me.picFinger2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picFinger2.TabIndex = 51
         Me.picFinger2.TabStop = False
+        Me.picFinger2.WaitOnLoad = True
         '
         'picTrinket1
         '
@@ -806,6 +824,7 @@ Partial Class Form1
         Me.picTrinket1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picTrinket1.TabIndex = 52
         Me.picTrinket1.TabStop = False
+        Me.picTrinket1.WaitOnLoad = True
         '
         'picTrinket2
         '
@@ -816,6 +835,7 @@ Partial Class Form1
         Me.picTrinket2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picTrinket2.TabIndex = 53
         Me.picTrinket2.TabStop = False
+        Me.picTrinket2.WaitOnLoad = True
         '
         'PictureBox1
         '
@@ -826,6 +846,7 @@ Partial Class Form1
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox1.TabIndex = 54
         Me.PictureBox1.TabStop = False
+        Me.PictureBox1.WaitOnLoad = True
         '
         'picMainHand
         '
@@ -836,6 +857,7 @@ Partial Class Form1
         Me.picMainHand.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picMainHand.TabIndex = 55
         Me.picMainHand.TabStop = False
+        Me.picMainHand.WaitOnLoad = True
         '
         'picOffHand
         '
@@ -846,6 +868,7 @@ Partial Class Form1
         Me.picOffHand.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picOffHand.TabIndex = 56
         Me.picOffHand.TabStop = False
+        Me.picOffHand.WaitOnLoad = True
         '
         'picRanged
         '
@@ -856,6 +879,7 @@ Partial Class Form1
         Me.picRanged.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picRanged.TabIndex = 57
         Me.picRanged.TabStop = False
+        Me.picRanged.WaitOnLoad = True
         '
         'PictureBox4
         '
@@ -866,6 +890,7 @@ Partial Class Form1
         Me.PictureBox4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox4.TabIndex = 58
         Me.PictureBox4.TabStop = False
+        Me.PictureBox4.WaitOnLoad = True
         '
         'WebBrowser1
         '
