@@ -352,7 +352,6 @@ Partial Class Form1
         '
         'btnGo
         '
-        Me.btnGo.ForeColor = System.Drawing.Color.Black
         Me.btnGo.Location = New System.Drawing.Point(722, 32)
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Size = New System.Drawing.Size(87, 23)
@@ -362,7 +361,6 @@ Partial Class Form1
         '
         'Button3
         '
-        Me.Button3.ForeColor = System.Drawing.Color.Black
         Me.Button3.Location = New System.Drawing.Point(815, 32)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(87, 23)
@@ -1191,11 +1189,11 @@ Partial Class Form1
         '
         'ShapeContainer1
         '
-        Me.ShapeContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.ShapeContainer1.Location = New System.Drawing.Point(0, 57)
         Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
         Me.ShapeContainer1.Name = "ShapeContainer1"
         Me.ShapeContainer1.Shapes.Add(Me.LineShape1)
-        Me.ShapeContainer1.Size = New System.Drawing.Size(1000, 630)
+        Me.ShapeContainer1.Size = New System.Drawing.Size(1000, 4)
         Me.ShapeContainer1.TabIndex = 88
         Me.ShapeContainer1.TabStop = False
         '
@@ -1205,8 +1203,8 @@ Partial Class Form1
         Me.LineShape1.Name = "LineShape1"
         Me.LineShape1.X1 = 10
         Me.LineShape1.X2 = 990
-        Me.LineShape1.Y1 = 59
-        Me.LineShape1.Y2 = 59
+        Me.LineShape1.Y1 = 2
+        Me.LineShape1.Y2 = 2
         '
         'Form1
         '
