@@ -3,7 +3,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' Starts the program as its own start does (My.MyApplication.Main) and lets a test act on its
-''' windows as a user's clicks and keys would. Windows Forms under Mono keeps one thread for the
+''' windows as a user's clicks and typing would. Windows Forms under Mono keeps one thread for the
 ''' whole process, so every start runs on the same thread, one after the other.
 ''' </summary>
 Public NotInheritable Class Viewer
@@ -64,7 +64,7 @@ Public NotInheritable Class Viewer
         Throw New TimeoutException("the window was not shown")
     End Function
 
-    Public Function OpenWindows() As Form()
+    Private Function OpenWindows() As Form()
         Return DirectCast(_invoker.Invoke(New Func(Of Form())(Function() Application.OpenForms.Cast(Of Form)().ToArray())), Form())
     End Function
 
@@ -110,8 +110,8 @@ Public NotInheritable Class Viewer
                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
                                                open.Close()
                                            Next
+                                           Application.Exit()
                                        End Sub))
-            _invoker.Invoke(New Action(Sub() Application.Exit()))
             _ended.WaitOne(10000)
         End If
         Dim failure As Exception = _failure
