@@ -138,6 +138,7 @@ Public Class Form1Tests
         _viewer.Run(Sub() _form.ToolStripLabel5.PerformClick())
         Dim thanks As Form4 = DirectCast(_viewer.Window("Form4"), Form4)
         _viewer.Run(Sub() Assert.Equal("Thanks", thanks.Text))
+        _viewer.Run(Sub() Assert.True(thanks.ClientRectangle.Contains(thanks.Label1.Bounds), thanks.Label1.Bounds.ToString()))
         _viewer.Run(Sub() _form.ToolStripButton3.PerformClick())
         Dim help As Form3 = DirectCast(_viewer.Window("Form3"), Form3)
         _viewer.Run(Sub() help.ToolStripButton1.PerformClick())

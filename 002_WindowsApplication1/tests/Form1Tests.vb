@@ -171,6 +171,7 @@ Public Class Form1Tests
         _viewer.Run(Sub() _form.ThanksToolStripMenuItem.PerformClick())
         Dim thanks As Form4 = DirectCast(_viewer.Window("Form4"), Form4)
         _viewer.Run(Sub() Assert.StartsWith("Thanks", thanks.Label1.Text))
+        _viewer.Run(Sub() Assert.True(thanks.ClientRectangle.Contains(thanks.Label1.Bounds), thanks.Label1.Bounds.ToString()))
         _viewer.Start(Sub() _form.ExitToolStripMenuItem.PerformClick())
         Assert.True(_viewer.Ended())
     End Sub
