@@ -88,27 +88,25 @@ namespace WoWArmoryParser
         private ReputationTab _Reputation;
         public ReputationTab Reputation
         {
-            get
-            {
-                if (_Reputation == null)
-                {
-                    _Reputation = _Parser.GetEntity<ReputationTab>("/character-reputation.xml", HttpUtility.ParseQueryString(Url));
-                }
-                return _Reputation;
-            }
+            get { return PageOfItsOwn(ref _Reputation, "/character-reputation.xml"); }
         }
 
         private TalentGroupsTab _Talents;
         public TalentGroupsTab Talents
         {
-            get
+            get { return PageOfItsOwn(ref _Talents, "/character-talents.xml"); }
+        }
+
+        /// <summary>
+        /// Fetches the page with the sheet's realm and name the first time, then returns the kept one.
+        /// </summary>
+        private T PageOfItsOwn<T>(ref T page, string fileName) where T : ArmoryEntity, new()
+        {
+            if (page == null)
             {
-                if (_Talents == null)
-                {
-                    _Talents = _Parser.GetEntity<TalentGroupsTab>("/character-talents.xml", HttpUtility.ParseQueryString(Url));
-                }
-                return _Talents;
+                page = _Parser.GetEntity<T>(fileName, HttpUtility.ParseQueryString(Url));
             }
+            return page;
         }
 
         #endregion
