@@ -10,16 +10,21 @@ Public NotInheritable Class Viewer
     Implements IDisposable
 
     Private Shared _program As MethodInfo
+    Private Shared _ui As Thread
     Private Shared _invoker As Control
+    ''' <summary>How long a test waits for the program's thread, in milliseconds.</summary>
+    Private Const Limit As Integer = 60000
     Private Shared ReadOnly _start As New AutoResetEvent(False)
     Private Shared ReadOnly _ended As New ManualResetEvent(True)
     Private Shared _failure As Exception
     Public ReadOnly Main As Form
 
     Public Sub New(ByVal program As Assembly)
-        If _invoker Is Nothing Then
+        _ended.Reset()
+        If _ui Is Nothing Then
             Dim ready As New ManualResetEvent(False)
-            Dim ui As New Thread(Sub()
+            _ui = New Thread(Sub()
+                                 Try
                                      _invoker = New Control()
                                      _invoker.CreateControl()
                                      ready.Set()
@@ -32,18 +37,37 @@ Public NotInheritable Class Viewer
                                          End Try
                                          _ended.Set()
                                      Loop
-                                 End Sub)
-            ui.SetApartmentState(ApartmentState.STA)
-            ui.IsBackground = True
-            ui.Start()
-            ready.WaitOne()
+                                 Catch ex As Exception
+                                     _failure = ex
+                                     _ended.Set()
+                                 End Try
+                             End Sub)
+            _ui.SetApartmentState(ApartmentState.STA)
+            _ui.IsBackground = True
+            _ui.Start()
+            If WaitHandle.WaitAny({ready, _ended}, Limit) <> 0 Then Throw Failure("the program's thread did not start")
         End If
+        If Not _ui.IsAlive Then Throw Failure("the program's thread has ended")
         _program = program.GetType("WindowsApplication1.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-        _ended.Reset()
         _start.Set()
         Main = Window("Form1")
         Pause()
     End Sub
+
+    Private Shared Function Failure(ByVal message As String) As Exception
+        Return New InvalidOperationException(message, _failure)
+    End Function
+
+    ''' <summary>
+    ''' Runs on the program's thread and waits for it. Fails with the program's reason when the
+    ''' program ends first, and when its thread does not answer within the limit.
+    ''' </summary>
+    Private Shared Function Invoke(ByVal action As [Delegate]) As Object
+        Dim result As IAsyncResult = _invoker.BeginInvoke(action)
+        If WaitHandle.WaitAny({result.AsyncWaitHandle, _ended}, Limit) = WaitHandle.WaitTimeout Then Throw Failure("the program's thread did not answer")
+        If Not result.IsCompleted Then Throw Failure("the program has ended")
+        Return _invoker.EndInvoke(result)
+    End Function
 
     ''' <summary>Waits until a window of that name is shown.</summary>
     Public Function Window(ByVal name As String) As Form
@@ -65,7 +89,7 @@ Public NotInheritable Class Viewer
     End Function
 
     Private Function OpenWindows() As Form()
-        Return DirectCast(_invoker.Invoke(New Func(Of Form())(Function() Application.OpenForms.Cast(Of Form)().ToArray())), Form())
+        Return DirectCast(Invoke(New Func(Of Form())(Function() Application.OpenForms.Cast(Of Form)().ToArray())), Form())
     End Function
 
     ''' <summary>
@@ -73,7 +97,7 @@ Public NotInheritable Class Viewer
     ''' finish what it started, such as loading pictures.
     ''' </summary>
     Public Sub Run(ByVal action As Action)
-        _invoker.Invoke(action)
+        Invoke(action)
         Pause()
     End Sub
 
@@ -84,7 +108,7 @@ Public NotInheritable Class Viewer
 
     Private Sub Pause()
         If _ended.WaitOne(300) Then Return
-        _invoker.Invoke(New Action(Sub() Application.DoEvents()))
+        Invoke(New Action(Sub() Application.DoEvents()))
     End Sub
 
     ''' <summary>
@@ -106,12 +130,12 @@ Public NotInheritable Class Viewer
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not _ended.WaitOne(0) Then
-            _invoker.Invoke(New Action(Sub()
-                                           For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                               open.Close()
-                                           Next
-                                           Application.Exit()
-                                       End Sub))
+            Invoke(New Action(Sub()
+                                  For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                      open.Close()
+                                  Next
+                                  Application.Exit()
+                              End Sub))
             _ended.WaitOne(10000)
         End If
         Dim failure As Exception = _failure
