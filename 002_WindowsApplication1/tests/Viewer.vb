@@ -39,13 +39,12 @@ Public NotInheritable Class Viewer
                                      Loop
                                  Catch ex As Exception
                                      _failure = ex
-                                     _ended.Set()
                                  End Try
                              End Sub)
             _ui.SetApartmentState(ApartmentState.STA)
             _ui.IsBackground = True
             _ui.Start()
-            If WaitHandle.WaitAny({ready, _ended}, Limit) <> 0 Then Throw Failure("the program's thread did not start")
+            Await(ready)
         End If
         If Not _ui.IsAlive Then Throw Failure("the program's thread has ended")
         _program = program.GetType("WindowsApplication1.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
@@ -59,13 +58,24 @@ Public NotInheritable Class Viewer
     End Function
 
     ''' <summary>
-    ''' Runs on the program's thread and waits for it. Fails with the program's reason when the
-    ''' program ends first, and when its thread does not answer within the limit.
+    ''' Waits until done is set. Fails with the program's reason when the program ends first, when
+    ''' its thread has ended, and when that thread does not answer within the limit.
     ''' </summary>
+    Private Shared Sub Await(ByVal done As WaitHandle)
+        For waited As Integer = 0 To Limit Step 100
+            Select Case WaitHandle.WaitAny({done, _ended}, 100)
+                Case 0 : Return
+                Case 1 : Throw Failure("the program has ended")
+            End Select
+            If Not _ui.IsAlive Then Throw Failure("the program's thread has ended")
+        Next
+        Throw Failure("the program's thread did not answer")
+    End Sub
+
+    ''' <summary>Runs on the program's thread and waits for it.</summary>
     Private Shared Function Invoke(ByVal action As [Delegate]) As Object
         Dim result As IAsyncResult = _invoker.BeginInvoke(action)
-        If WaitHandle.WaitAny({result.AsyncWaitHandle, _ended}, Limit) = WaitHandle.WaitTimeout Then Throw Failure("the program's thread did not answer")
-        If Not result.IsCompleted Then Throw Failure("the program has ended")
+        Await(result.AsyncWaitHandle)
         Return _invoker.EndInvoke(result)
     End Function
 
