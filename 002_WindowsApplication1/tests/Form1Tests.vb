@@ -133,12 +133,7 @@ Public Class Form1Tests
     Public Sub SaveAndOpenACharacterFile()
         Dim file As String = Path.Combine(Path.GetTempPath(), "viewer-" & Guid.NewGuid().ToString("N"))
         LookUp("grubnak", 1, "Aegwynn")
-        ' Mono's file dialogs open in the folder they showed last, which Mono keeps for the user. When
-        ' an earlier run's folder is gone, the dialog stops to say so, and the answer below would wait.
-        _viewer.Run(Sub()
-                        _form.SaveFileDialog1.InitialDirectory = Path.GetTempPath()
-                        _form.OpenFileDialog1.InitialDirectory = Path.GetTempPath()
-                    End Sub)
+        _viewer.OpenDialogsIn(Path.GetTempPath(), _form.SaveFileDialog1, _form.OpenFileDialog1)
         _viewer.Start(Sub() _form.SaveFileToolStripMenuItem.PerformClick())
         AnswerFileDialog(file, "Save")
         Assert.Equal(New String() {"Grubnak", "1", "0"}, IO.File.ReadAllLines(file & ".vcf"))

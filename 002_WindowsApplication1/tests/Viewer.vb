@@ -122,6 +122,15 @@ Public NotInheritable Class Viewer
     End Sub
 
     ''' <summary>
+    ''' Makes these file dialogs open in the folder. Otherwise Mono opens them in the folder they showed
+    ''' last, which it keeps for the user; when an earlier run's folder is gone, the dialog stops to say
+    ''' so, and an answer would wait.
+    ''' </summary>
+    Public Sub OpenDialogsIn(ByVal folder As String, ByVal ParamArray dialogs As FileDialog())
+        Run(Sub() Array.ForEach(dialogs, Sub(d) d.InitialDirectory = folder))
+    End Sub
+
+    ''' <summary>
     ''' Answers a dialog as a user would: types the text into its focused box, if any, and presses
     ''' its button of that caption. (Under Xvfb with no window manager the dialog never becomes the
     ''' active window, so keys sent to it would go astray.)
