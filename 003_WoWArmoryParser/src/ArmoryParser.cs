@@ -242,22 +242,26 @@ namespace WoWArmoryParser
         /// <param name="parameters">Parameters of the url</param>
         public XElement LoadPageFromArmory(Uri path, NameValueCollection parameters)
         {
-            var wc = new WebClient();
-            // Every parameter becomes a query-string pair, e.g. r=realm and n=name.
-            foreach (string key in parameters.AllKeys)
+            using (var wc = new WebClient())
             {
-                wc.QueryString.Add(key, parameters[key]);
+                // Every parameter becomes a query-string pair, e.g. r=realm and n=name.
+                foreach (string key in parameters.AllKeys)
+                {
+                    wc.QueryString.Add(key, parameters[key]);
+                }
+                // The page is requested with this browser-like user agent string.
+                wc.Headers.Add("user-agent", "MSIE 7.0");
+                // Closing the reader closes the response, which frees its connection for the next
+                // page, also when the page fails to parse.
+                using (var reader = new XmlTextReader(wc.OpenRead(path)))
+                {
+                    // With no resolver, the reader does not fetch external DTDs or entities the page
+                    // refers to.
+                    reader.XmlResolver = null;
+                    var bop = XElement.Load(reader);
+                    return bop;
+                }
             }
-            // The page is requested with this browser-like user agent string.
-            wc.Headers.Add("user-agent", "MSIE 7.0");
-            var reader = new XmlTextReader(wc.OpenRead(path));
-            // With no resolver, the reader does not fetch external DTDs or entities the page
-            // refers to.
-            reader.XmlResolver = null;
-            var bop = XElement.Load(reader);
-            // Closing the reader closes the response, which frees its connection for the next page.
-            reader.Close();
-            return bop;
         }
 
         /// <summary>

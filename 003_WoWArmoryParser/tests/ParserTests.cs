@@ -17,6 +17,11 @@ namespace WoWArmoryParser.Tests
         [Fact]
         public void GetCharacterReadsTheSheet()
         {
+            // A page that is no XML must still free its connection, or the sheet below waits.
+            var image = new System.Uri("http://eu.wowarmory.com/_images/icons/class/2.gif");
+            for (int i = 0; i < 3; i++)
+                Assert.Throws<System.Xml.XmlException>(() => new ArmoryParser(RegionEnum.Europe).LoadPageFromArmory(image, new System.Collections.Specialized.NameValueCollection()));
+
             var c = ArmoryParser.GetCharacter(RegionEnum.Europe, "Aerie Peak", "Aldric");
 
             Assert.Equal(RaceEnum.Human, c.Race);
