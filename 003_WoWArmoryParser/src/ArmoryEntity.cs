@@ -265,8 +265,8 @@ namespace WoWArmoryParser
 
                     // A repeated key in the XML makes Add throw ArgumentException.
                     dicAddMethod.Invoke(dicObj, new object[] { fKey, fValue });
-                    property.Property.SetValue(this, dicObj, null);
                 }
+                property.Property.SetValue(this, dicObj, null);
             }
             else
                 throw new NotImplementedException();
