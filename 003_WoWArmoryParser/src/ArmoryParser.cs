@@ -277,12 +277,13 @@ namespace WoWArmoryParser
                 {
                     if (_provider == null)
                     {
+                        ArmoryCacheServiceProvider provider;
                         var section = (ArmoryCacheServiceSection)WebConfigurationManager.GetSection("system.web/ArmoryCacheService");
                         // With no configuration section, pages are always fetched directly from
                         // the armory.
                         if (section == null)
                         {
-                            _provider = new DirectAccessArmoryCacheServiceProvider();
+                            provider = new DirectAccessArmoryCacheServiceProvider();
                         }
                         else
                         {
@@ -290,16 +291,18 @@ namespace WoWArmoryParser
                             ProvidersHelper.InstantiateProviders(section.Providers, _providers, typeof(ArmoryCacheServiceProvider));
                             // The indexer gives null when DefaultProvider names no configured
                             // provider, handled just below.
-                            _provider = _providers[section.DefaultProvider];
+                            provider = _providers[section.DefaultProvider];
 
-                            if (_provider == null)
+                            if (provider == null)
                             {
-                                _provider = new DirectAccessArmoryCacheServiceProvider();
+                                provider = new DirectAccessArmoryCacheServiceProvider();
                             }
                         }
                         // Set for every provider, because the direct provider calls back into this
-                        // parser to fetch pages.
-                        _provider.Parser = this;
+                        // parser to fetch pages; only then is it shared, so that no other thread
+                        // uses it before.
+                        provider.Parser = this;
+                        _provider = provider;
                     }
                 }
             }
