@@ -119,7 +119,7 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Fetches the character and fills the whole form. Any exception ends the filling and is
-    ''' discarded with no message. Controls not reached yet keep the values clear() gave them.
+    ''' shown in a message. Controls not reached yet keep the values they had.
     ''' </summary>
     Private Sub get_character_information()
         Me.CheckBox1.Enabled = True
@@ -220,16 +220,22 @@ Public Class Form1
 
             Me.SaveFileToolStripMenuItem.Enabled = True
             System.Windows.Forms.Application.DoEvents()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Viewer")
         End Try
 
     End Sub
     ''' <summary>
     ''' Fills the gear arrays for slots 0 to 18. Each slot has its own Try, so an empty or missing
-    ''' slot keeps the "" or 0 that clear() set and the other slots still load.
+    ''' slot keeps the "" or 0 set first here and the other slots still load.
     ''' </summary>
     Private Sub set_armory(ByVal server As Integer, ByVal realm As String, ByVal ch_name As String)
         Dim character As WoWArmoryParser.CharacterInfo
+        For i As Integer = 0 To 18
+            weap_name(i) = ""
+            weap_icon(i) = ""
+            weap_id(i) = 0
+        Next
 
         Try
             character = WoWArmoryParser.ArmoryParser.GetCharacter(server, Trim(realm), Trim(ch_name))
@@ -400,7 +406,8 @@ Public Class Form1
         End Try
 
         ' All 19 slots are added, empty ones included, so the combo index stays equal to the array
-        ' index.
+        ' index. The list is emptied first, as a lookup without Clear adds to it.
+        Me.comboArmour.Items.Clear()
         For i As Integer = 0 To 18
 
             Me.comboArmour.Items.Add(weap_name(i))
@@ -573,6 +580,8 @@ Public Class Form1
                 Me.comboEU.SelectedIndex = file_char_realm
                 char_realm = Trim(Me.comboEU.SelectedItem)
             ElseIf file_char_region = 1 Then
+                ' Setting the region first shows its realm list, as the region combo does by hand.
+                Me.comboRegion.SelectedIndex = 1
                 Me.comboEU.Visible = False
                 Me.comboUSA.Visible = True
                 Me.comboUSA.SelectedIndex = file_char_realm

@@ -63,6 +63,12 @@ Public Class Form1Tests
                         Assert.True(_form.SaveFileToolStripMenuItem.Enabled)
                     End Sub)
         Assert.Contains("http://eu.wowarmory.com/character-model-embed.xml?r=Aerie Peak&cn=Aldric&rhtml=true", File.ReadAllText(_model))
+        LookUp("elwyna")
+        _viewer.Run(Sub()
+                        Assert.Equal(19, _form.comboArmour.Items.Count)
+                        Assert.Equal("Circlet of the Grove", _form.comboArmour.Items(0))
+                        Assert.Equal("", _form.comboArmour.Items(1))
+                    End Sub)
     End Sub
 
     <Fact>
@@ -146,6 +152,15 @@ Public Class Form1Tests
                         Assert.Equal("Elwyna", _form.txtName.Text)
                         Assert.Equal("Aerie Peak", _form.comboEU.SelectedItem)
                         Assert.Equal("Druid", _form.Label4.Text)
+                    End Sub)
+
+        IO.File.WriteAllLines(file & ".vcf", {"Grubnak", "1", "0"})
+        _viewer.Start(Sub() _form.OpenToolStripMenuItem.PerformClick())
+        AnswerFileDialog(file & ".vcf", "Open")
+        _viewer.Run(Sub()
+                        Assert.Equal("Grubnak@Aegwynn Armory Viewer.", _form.Text)
+                        Assert.Equal(1, _form.comboRegion.SelectedIndex)
+                        Assert.True(_form.comboUSA.Visible)
                     End Sub)
     End Sub
 
