@@ -16,7 +16,7 @@ Partial Public Class Form1
 
             c_name = Trim(txtName.Text)
             c_race = my_toon.Race
-            c_class = (my_toon.Race)
+            c_class = (my_toon.CharacterClass)
             ' A faction that is neither Alliance nor Horde leaves both faction pictures as they
             ' were.
             If my_toon.Faction = FactionEnum.Alliance Then
@@ -74,7 +74,7 @@ Partial Public Class Form1
             lblPower.Text = "Power: " & my_toon.Ranged.AttackPower.Effective
             lblHitRatingRanged.Text = "Hit Rating: " & my_toon.Ranged.Hit.Rating
             lblCritChanceRanged.Text = "Crit Chance: " & my_toon.Ranged.CritChance.Percent & "%"
-            lblDamage.Text = "Bonus Damage: " & my_toon.Spell.Penetration.Value
+            lblDamage.Text = "Bonus Damage: " & my_toon.Spell.SpellSchools.Values.Max(Function(school) school.BonusDamage)
             lblHealing.Text = "Bonus Healing: " & my_toon.Spell.HealingBonus
             lblHit.Text = "Hit Rating:" & my_toon.Spell.HitRating.Rating
             lblCrit.Text = "Crit Chance: " & my_toon.Spell.CritRating
@@ -108,8 +108,9 @@ Partial Public Class Form1
             picClass.ImageLocation = char_class
             picRace.ImageLocation = char_race
 
-        Catch
+        Catch ex As Exception
             '****above code could be used in a logic that checks for a good response before starting this next chunk
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Viewer")
         End Try
         'fake out to show that something is happening
         Label3.Text = my_toon.Race.ToString
@@ -144,8 +145,15 @@ Partial Public Class Form1
     Private Sub set_armory(ByVal server As Integer, ByVal realm As String, ByVal ch_name As String)
         'dynamic link for getting toon armory data imagelocation call into picture boxes
         Dim my_toon As CharacterInfo = ArmoryParser.GetCharacter(CType(server, RegionEnum), Trim(realm), Trim(ch_name))
+        For i As Integer = 0 To 18
+            weap_name(i) = ""
+            weap_icon(i) = ""
+            weap_id(i) = 0
+            weap_level(i) = 0
+            weap_quality(i) = 0
+        Next
         ' If reading a slot throws, any assignments before the failing one are kept and the rest
-        ' keep their old values, so a slot's entries can be left partly updated.
+        ' stay empty, so a slot's entries can be left partly filled.
         Try : weap_name(0) = my_toon.EquippedItems.Slots.Head.Name : weap_icon(0) = "http://eu.wowarmory.com/wow-icons/_images/64x64/" & my_toon.EquippedItems.Slots.Head.Icon & ".jpg" : weap_id(0) = my_toon.EquippedItems.Slots.Head.ID : weap_level(0) = my_toon.EquippedItems.Slots.Head.RequiredLevel : weap_quality(0) = my_toon.EquippedItems.Slots.Head.Quality : Catch : End Try
         Try : weap_name(1) = my_toon.EquippedItems.Slots.Necklace.Name : weap_icon(1) = "http://eu.wowarmory.com/wow-icons/_images/64x64/" & my_toon.EquippedItems.Slots.Necklace.Icon & ".jpg" : weap_id(1) = my_toon.EquippedItems.Slots.Necklace.ID : weap_level(1) = my_toon.EquippedItems.Slots.Necklace.RequiredLevel : weap_quality(1) = my_toon.EquippedItems.Slots.Necklace.Quality : Catch : End Try
         Try : weap_name(2) = my_toon.EquippedItems.Slots.Shoulders.Name : weap_icon(2) = "http://eu.wowarmory.com/wow-icons/_images/64x64/" & my_toon.EquippedItems.Slots.Shoulders.Icon & ".jpg" : weap_id(2) = my_toon.EquippedItems.Slots.Shoulders.ID : weap_level(2) = my_toon.EquippedItems.Slots.Shoulders.RequiredLevel : weap_quality(2) = my_toon.EquippedItems.Slots.Shoulders.Quality : Catch : End Try

@@ -98,9 +98,9 @@ Partial Public Class Form1
         Dim docsArray(12) As String
         Dim i As Int16
 
-        ' This relative name resolves against the current directory, while the navigation below
-        ' uses the startup folder. The page is found only when these are the same folder.
-        Dim createHtml As New System.IO.StreamWriter("character-create.html")
+        ' Written to the startup folder, where the navigation below looks for it, whatever the
+        ' current directory is.
+        Dim createHtml As New System.IO.StreamWriter(Application.StartupPath + "\character-create.html")
         Dim char_url As String = Nothing
 
         ' A server of 1 selects the US host and 0 the EU host. Any other value leaves char_url
@@ -359,6 +359,8 @@ Partial Public Class Form1
                 char_realm = Trim(comboEU.SelectedItem)
             End If
             If file_char_region = 1 Then
+                ' Setting the region first shows its realm list, as the region combo does by hand.
+                comboRegion.SelectedIndex = 1
                 comboEU.Visible = False
                 comboUSA.Visible = True
                 comboUSA.SelectedIndex = file_char_realm
@@ -376,13 +378,13 @@ Partial Public Class Form1
         End If
 
         file_char_name = Trim(txtName.Text)
-        ' The region comes from the last lookup, not from comboRegion.
+        ' The region comes from the last lookup, not from comboRegion, and so does the realm list.
         file_char_region = reg_click
 
-        If comboRegion.SelectedIndex = 0 Then
+        If reg_click = 0 Then
             file_char_realm = comboEU.SelectedIndex
         End If
-        If comboRegion.SelectedIndex = 1 Then
+        If reg_click = 1 Then
             file_char_realm = comboUSA.SelectedIndex
         End If
 

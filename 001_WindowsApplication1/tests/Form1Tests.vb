@@ -12,6 +12,13 @@ Public Class Form1Tests
         _viewer.Dispose()
     End Sub
 
+    ''' <summary>The model page, which the program shows from its own folder.</summary>
+    Private Function ModelPage() As String
+        Dim page As String = Nothing
+        _viewer.Run(Sub() page = File.ReadAllText(Path.Combine(Application.StartupPath, "character-create.html")))
+        Return page
+    End Function
+
     Private Sub LookUp(ByVal name As String)
         _viewer.Run(Sub()
                         _form.txtName.Text = name
@@ -38,7 +45,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub GoFillsTheForm()
-        File.Delete("character-create.html")
+        _viewer.Run(Sub() File.Delete(Path.Combine(Application.StartupPath, "character-create.html")))
         LookUp("aldric")
         _viewer.Run(Sub()
                         Assert.Equal("Aldric", _form.txtName.Text)
@@ -54,7 +61,7 @@ Public Class Form1Tests
                         Assert.Equal({"Health: 22450", "Mana: 9870", "Strength: 1420", "Agility: 310", "Stamina: 1650", "Intellect: 180", "Spirit: 195", "Armor: 24310"}, Texts(_form.GroupBox4))
                         Assert.Equal({"Damage:1240", "Speed:410", "Power:3050", "Hit Rating:263", "Crit Chance:27.55", "Expertise:26"}, Texts(_form.GroupBox5))
                         Assert.Equal({"Damage: 180", "Speed: 2.8", "Power: 318", "Hit Rating: 263", "Crit Chance: 9.25%"}, Texts(_form.GroupBox2))
-                        Assert.Equal({"Bonus Damage: 12", "Bonus Healing: 720", "Hit Rating:45", "Crit Chance: 212", "Haste Rating: 6.75%", "Mana Regen: 310.25"}, Texts(_form.GroupBox1))
+                        Assert.Equal({"Bonus Damage: 640", "Bonus Healing: 720", "Hit Rating:45", "Crit Chance: 212", "Haste Rating: 6.75%", "Mana Regen: 310.25"}, Texts(_form.GroupBox1))
                         Assert.Equal({"Armor:24310", "Defense:542", "Dodge:14.12", "Parry:15.33", "Block:22.07", "Resilience:120"}, Texts(_form.GroupBox3))
                         Assert.Equal("http://eu.wowarmory.com/_images/icons/class/2.gif", _form.picClass.ImageLocation)
                         Assert.Equal("http://eu.wowarmory.com/_images/portraits/wow-default/0-1-2.gif", _form.picRace.ImageLocation)
@@ -67,7 +74,12 @@ Public Class Form1Tests
                         Assert.Equal("Aldric's Character Sheet", _form.ToolStripLabel6.Text)
                         Assert.Equal("Aldric's Armory View", _form.tslblOperation.Text)
                     End Sub)
-        Assert.Contains("http://eu.wowarmory.com/character-model-embed.xml?r=Aerie Peak&cn=Aldric&rhtml=true", File.ReadAllText("character-create.html"))
+        Assert.Contains("http://eu.wowarmory.com/character-model-embed.xml?r=Aerie Peak&cn=Aldric&rhtml=true", ModelPage())
+        LookUp("elwyna")
+        _viewer.Run(Sub()
+                        Assert.Equal("http://eu.wowarmory.com/wow-icons/_images/64x64/inv_helmet_47.jpg", _form.picHead.ImageLocation)
+                        Assert.Equal("", _form.picNeck.ImageLocation)
+                    End Sub)
     End Sub
 
     <Fact>
@@ -109,12 +121,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub SaveAndOpenACharacterFile()
         Dim file As String = Path.Combine(Path.GetTempPath(), "viewer-" & Guid.NewGuid().ToString("N"))
-        LookUp("grubnak")
+        LookUp("aldric")
+        _viewer.Run(Sub()
+                        _form.comboRegion.SelectedIndex = 1
+                        _form.comboUSA.SelectedIndex = 2
+                    End Sub)
         _viewer.OpenDialogsIn(Path.GetTempPath(), _form.SaveFileDialog1, _form.OpenFileDialog1)
         _viewer.Start(Sub() _form.SaveToolStripMenuItem.PerformClick())
         _viewer.Answer(_viewer.Dialog(), file, "Save")
         Dim saved As String = Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(file) & "*.vcf").Single()
-        Assert.Equal({"Grubnak", "0", "0"}, IO.File.ReadAllLines(saved))
+        Assert.Equal({"Aldric", "0", "0"}, IO.File.ReadAllLines(saved))
 
         IO.File.WriteAllLines(saved, {"Grubnak", "1", "0"})
         _viewer.Start(Sub() _form.OpenToolStripMenuItem.PerformClick())
@@ -125,7 +141,9 @@ Public Class Form1Tests
                         Assert.Equal("Orc", _form.Label3.Text)
                         Assert.True(_form.picHorde.Visible)
                         Assert.Equal("Health: 5210", _form.lblHealth.Text)
+                        Assert.Equal(1, _form.comboRegion.SelectedIndex)
                     End Sub)
+        Assert.Contains("http://www.wowarmory.com/character-model-embed.xml?r=Aegwynn&cn=Grubnak&rhtml=true", ModelPage())
     End Sub
 
     <Fact>
