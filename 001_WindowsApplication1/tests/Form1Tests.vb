@@ -8,16 +8,16 @@ Public Class Form1Tests
     Private ReadOnly _viewer As New Viewer(GetType(Form1).Assembly)
     Private ReadOnly _form As Form1 = DirectCast(_viewer.Main, Form1)
 
+    ''' <summary>The model page, which the program writes to and shows from its own folder.</summary>
+    Private _model As String
+
+    Public Sub New()
+        _viewer.Run(Sub() _model = Path.Combine(Application.StartupPath, "character-create.html"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         _viewer.Dispose()
     End Sub
-
-    ''' <summary>The model page, which the program shows from its own folder.</summary>
-    Private Function ModelPage() As String
-        Dim page As String = Nothing
-        _viewer.Run(Sub() page = File.ReadAllText(Path.Combine(Application.StartupPath, "character-create.html")))
-        Return page
-    End Function
 
     Private Sub LookUp(ByVal name As String)
         _viewer.Run(Sub()
@@ -45,7 +45,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub GoFillsTheForm()
-        _viewer.Run(Sub() File.Delete(Path.Combine(Application.StartupPath, "character-create.html")))
+        File.Delete(_model)
         LookUp("aldric")
         _viewer.Run(Sub()
                         Assert.Equal("Aldric", _form.txtName.Text)
@@ -74,7 +74,7 @@ Public Class Form1Tests
                         Assert.Equal("Aldric's Character Sheet", _form.ToolStripLabel6.Text)
                         Assert.Equal("Aldric's Armory View", _form.tslblOperation.Text)
                     End Sub)
-        Assert.Contains("http://eu.wowarmory.com/character-model-embed.xml?r=Aerie Peak&cn=Aldric&rhtml=true", ModelPage())
+        Assert.Contains("http://eu.wowarmory.com/character-model-embed.xml?r=Aerie Peak&cn=Aldric&rhtml=true", File.ReadAllText(_model))
         LookUp("elwyna")
         _viewer.Run(Sub()
                         Assert.Equal("http://eu.wowarmory.com/wow-icons/_images/64x64/inv_helmet_47.jpg", _form.picHead.ImageLocation)
@@ -143,7 +143,7 @@ Public Class Form1Tests
                         Assert.Equal("Health: 5210", _form.lblHealth.Text)
                         Assert.Equal(1, _form.comboRegion.SelectedIndex)
                     End Sub)
-        Assert.Contains("http://www.wowarmory.com/character-model-embed.xml?r=Aegwynn&cn=Grubnak&rhtml=true", ModelPage())
+        Assert.Contains("http://www.wowarmory.com/character-model-embed.xml?r=Aegwynn&cn=Grubnak&rhtml=true", IO.File.ReadAllText(_model))
     End Sub
 
     <Fact>
