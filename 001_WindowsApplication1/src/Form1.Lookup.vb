@@ -16,7 +16,7 @@ Partial Public Class Form1
 
             c_name = Trim(txtName.Text)
             c_race = my_toon.Race
-            c_class = (my_toon.CharacterClass)
+            c_class = my_toon.CharacterClass
             ' A faction that is neither Alliance nor Horde leaves both faction pictures as they
             ' were.
             If my_toon.Faction = FactionEnum.Alliance Then

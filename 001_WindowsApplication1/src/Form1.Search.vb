@@ -1,4 +1,4 @@
-Imports kralizek.wow.armory
+Imports WoWArmoryParser
 Imports Microsoft.VisualBasic.FileIO
 
 Partial Public Class Form1

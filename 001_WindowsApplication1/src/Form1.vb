@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.MouseEventArgs
 Imports System.IO
-Imports Kralizek.WoWArmoryParser
+Imports WoWArmoryParser
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
