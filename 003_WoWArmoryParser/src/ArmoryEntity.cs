@@ -67,16 +67,16 @@ namespace WoWArmoryParser
                 // Invariant culture makes "12.5" parse the same whatever the thread culture is,
                 // where some cultures use a comma for decimals.
                 var supportedCultureInfo = CultureInfo.InvariantCulture;
-                var attUValue = attribute.Value;
+                var attributeValue = attribute.Value;
 
                 if (propertyType.Equals(typeof(string)))
-                    value = attUValue;
+                    value = attributeValue;
                 else if (propertyType.Equals(typeof(int)) || (typeof(Enum).IsAssignableFrom(propertyType)))
-                    value = int.Parse(attUValue, supportedCultureInfo.NumberFormat);
+                    value = int.Parse(attributeValue, supportedCultureInfo.NumberFormat);
                 else if (propertyType.Equals(typeof(double)))
-                    value = double.Parse(attUValue, supportedCultureInfo.NumberFormat);
+                    value = double.Parse(attributeValue, supportedCultureInfo.NumberFormat);
                 else if (propertyType.Equals(typeof(DateTime)))
-                    value = DateTime.Parse(attUValue, supportedCultureInfo.DateTimeFormat);
+                    value = DateTime.Parse(attributeValue, supportedCultureInfo.DateTimeFormat);
                 else
                     throw new NotSupportedException();
 
@@ -97,12 +97,12 @@ namespace WoWArmoryParser
                 if (typeof(CustomProperty).IsAssignableFrom(property.Property.PropertyType))
                 {
                     var value = Activator.CreateInstance(property.Property.PropertyType, null);
-                    var xpropvalue = value as CustomProperty;
+                    var customProperty = value as CustomProperty;
 
-                    xpropvalue.LoadXElement(pElement);
+                    customProperty.LoadXElement(pElement);
                     // Parser is assigned only after LoadXElement returns, so it is still null
                     // while the element is being read.
-                    xpropvalue.Parser = _Parser;
+                    customProperty.Parser = _Parser;
 
                     property.Property.SetValue(this, value, null);
                 }
@@ -152,8 +152,8 @@ namespace WoWArmoryParser
                 // The property must accept a List of that type.
                 var elementType = property.Property.PropertyType.GetGenericArguments()[0];
                 var colType = typeof(List<>).MakeGenericType(new Type[] { elementType });
-                var obj = Activator.CreateInstance(colType, null);
-                var obAdd = colType.GetMethod("Add", BindingFlags.Public | BindingFlags.Instance);
+                var listObj = Activator.CreateInstance(colType, null);
+                var listAddMethod = colType.GetMethod("Add", BindingFlags.Public | BindingFlags.Instance);
 
                 foreach (var cElement in collections)
                 {
@@ -164,7 +164,7 @@ namespace WoWArmoryParser
                             text = cElement.Value;
                         else
                             text = cElement.Attribute(colPropertyAttribute.AttributeName).Value;
-                        obAdd.Invoke(obj, new object[] { text });
+                        listAddMethod.Invoke(listObj, new object[] { text });
                     }
                     else if (typeof(CustomProperty).IsAssignableFrom(elementType))
                     {
@@ -173,7 +173,7 @@ namespace WoWArmoryParser
                         colProp.LoadXElement(cElement);
 
                         colProp.Parser = _Parser;
-                        obAdd.Invoke(obj, new object[] { colObj });
+                        listAddMethod.Invoke(listObj, new object[] { colObj });
                     }
                     else if (typeof(ArmoryEntity).IsAssignableFrom(elementType))
                     {
@@ -183,13 +183,13 @@ namespace WoWArmoryParser
                         ecEntity.Load(cElement);
                         ecEntity._Parser = _Parser;
 
-                        obAdd.Invoke(obj, new object[] { ecObj });
+                        listAddMethod.Invoke(listObj, new object[] { ecObj });
                     }
                     else
                         throw new NotImplementedException();
                 }
 
-                property.Property.SetValue(this, obj, null);
+                property.Property.SetValue(this, listObj, null);
 
             }
             else if (property.Attribute is ArmoryDictionaryPropertyAttribute)

@@ -21,7 +21,7 @@ namespace WoWArmoryParser
         private RegionEnum _Region;
 
         /// <summary>
-        /// Cache proider
+        /// Cache provider
         /// </summary>
         private ArmoryCacheServiceProvider _provider = null;
 
@@ -77,10 +77,10 @@ namespace WoWArmoryParser
             parameters.Add("r", realm);
             parameters.Add("n", characterName);
             // r is the realm and n the name; false lets a caching provider return a stored copy.
-            var bop = ArmoryProvider.GetArmoryPage(GetFilePath("/character-sheet.xml"), parameters, false);
-            var CharacterInfo = new CharacterInfo(this);
-            CharacterInfo.Load(bop);
-            return CharacterInfo;
+            var xml = ArmoryProvider.GetArmoryPage(GetFilePath("/character-sheet.xml"), parameters, false);
+            var characterInfo = new CharacterInfo(this);
+            characterInfo.Load(xml);
+            return characterInfo;
         }
 
         /// <summary>
@@ -111,9 +111,9 @@ namespace WoWArmoryParser
             parameters.Add("r", realm);
             parameters.Add("n", guildName);
             var xml = ArmoryProvider.GetArmoryPage(GetFilePath("/guild-info.xml"), parameters, false);
-            var GuildInfo = new GuildInfo(this);
-            GuildInfo.Load(xml);
-            return GuildInfo;
+            var guildInfo = new GuildInfo(this);
+            guildInfo.Load(xml);
+            return guildInfo;
         }
 
         /// <summary>
@@ -145,9 +145,9 @@ namespace WoWArmoryParser
             // The size is sent as its numeric value, e.g. Team3v3 becomes "3".
             parameters.Add("ts", ((int)size).ToString());
             var xml = ArmoryProvider.GetArmoryPage(GetFilePath("/team-info.xml"), parameters, false);
-            var ArenaTeamInfo = new ArenaTeamInfo(this);
-            ArenaTeamInfo.Load(xml);
-            return ArenaTeamInfo;
+            var arenaTeamInfo = new ArenaTeamInfo(this);
+            arenaTeamInfo.Load(xml);
+            return arenaTeamInfo;
         }
 
         /// <summary>
@@ -258,8 +258,7 @@ namespace WoWArmoryParser
                     // With no resolver, the reader does not fetch external DTDs or entities the page
                     // refers to.
                     reader.XmlResolver = null;
-                    var bop = XElement.Load(reader);
-                    return bop;
+                    return XElement.Load(reader);
                 }
             }
         }

@@ -157,35 +157,35 @@ namespace WoWArmoryParser
                 // Tier bounds: below -6000 Hated, then Hostile up to -3000, Unfriendly up to 0,
                 // Neutral up to 3000, Friendly up to 9000, Honored up to 21000, Revered up to
                 // 42000, else Exalted. E.g. 10000 is Honored.
-                if (Value < -6000)
+                if (Value < (int)ReputationEnum.Hostile)
                 {
                     status = ReputationEnum.Hated;
                 }
-                else if (Value >= -6000 && Value < -3000)
+                else if (Value >= (int)ReputationEnum.Hostile && Value < (int)ReputationEnum.Unfriendly)
                 {
                     status = ReputationEnum.Hostile;
                 }
-                else if (Value >= -3000 && Value < 0)
+                else if (Value >= (int)ReputationEnum.Unfriendly && Value < (int)ReputationEnum.Neutral)
                 {
                     status = ReputationEnum.Unfriendly;
                 }
-                else if (Value >= 0 && Value < 3000)
+                else if (Value >= (int)ReputationEnum.Neutral && Value < (int)ReputationEnum.Friendly)
                 {
                     status = ReputationEnum.Neutral;
                 }
-                else if (Value >= 3000 && Value < 9000)
+                else if (Value >= (int)ReputationEnum.Friendly && Value < (int)ReputationEnum.Honored)
                 {
                     status = ReputationEnum.Friendly;
                 }
-                else if (Value >= 9000 && Value < 21000)
+                else if (Value >= (int)ReputationEnum.Honored && Value < (int)ReputationEnum.Revered)
                 {
                     status = ReputationEnum.Honored;
                 }
-                else if (Value >= 21000 && Value < 42000)
+                else if (Value >= (int)ReputationEnum.Revered && Value < (int)ReputationEnum.Exalted)
                 {
                     status = ReputationEnum.Revered;
                 }
-                else if (Value >= 42000)
+                else if (Value >= (int)ReputationEnum.Exalted)
                 {
                     status = ReputationEnum.Exalted;
                 }

@@ -18,7 +18,7 @@ namespace WoWArmoryParser
         /// Gets the minimal damage of the weapon
         /// </summary>
         [ArmoryAttributeProperty("@min")]
-        public double Percent { get; internal set; }
+        public double Min { get; internal set; }
 
         /// <summary>
         /// Gets the speed of the weapon

@@ -17,24 +17,24 @@ namespace WoWArmoryParser
 
         #region Extract Value as specific type
 
-        public static Int32 GetAttributeValueAsInt(this XAttribute elem)
+        public static Int32 GetAttributeValueAsInt(this XAttribute attribute)
         {
             // Invariant culture, so "1.5" reads as one and a half even when the thread culture
             // uses a comma.
             var culture = CultureInfo.InvariantCulture;
-            return Int32.Parse(elem.Value, culture.NumberFormat);
+            return Int32.Parse(attribute.Value, culture.NumberFormat);
         }
 
-        public static Double GetAttributeValueAsDouble(this XAttribute elem)
+        public static Double GetAttributeValueAsDouble(this XAttribute attribute)
         {
             var culture = CultureInfo.InvariantCulture;
-            return Double.Parse(elem.Value, culture.NumberFormat);
+            return Double.Parse(attribute.Value, culture.NumberFormat);
         }
 
-        public static DateTime GetAttributeValueAsDateTime(this XAttribute elem)
+        public static DateTime GetAttributeValueAsDateTime(this XAttribute attribute)
         {
             var culture = CultureInfo.InvariantCulture;
-            return DateTime.Parse(elem.Value, culture.DateTimeFormat);
+            return DateTime.Parse(attribute.Value, culture.DateTimeFormat);
         }
 
         public static Int32 GetAttributeValueAsInt(this XElement elem, string xpath)
