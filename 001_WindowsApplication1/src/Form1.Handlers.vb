@@ -100,7 +100,7 @@ Partial Public Class Form1
 
         ' Written to the startup folder, where the navigation below looks for it, whatever the
         ' current directory is.
-        Dim createHtml As New System.IO.StreamWriter(Application.StartupPath + "\character-create.html")
+        Dim writer As New System.IO.StreamWriter(Application.StartupPath + "\character-create.html")
         Dim char_url As String = Nothing
 
         ' A server of 1 selects the US host and 0 the EU host. Any other value leaves char_url
@@ -123,9 +123,9 @@ Partial Public Class Form1
         ' Only the nine filled entries 0 to 8 are written. The rest of docsArray stays Nothing and
         ' would add blank lines.
         For i = 0 To 8
-            createHtml.WriteLine(docsArray(i))
+            writer.WriteLine(docsArray(i))
         Next
-        createHtml.Close()
+        writer.Close()
         WebBrowser1.Navigate(Application.StartupPath + "\character-create.html")
     End Sub
 

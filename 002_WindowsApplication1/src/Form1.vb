@@ -46,7 +46,7 @@ Public Class Form1
     ''' </summary>
     Dim file_char_region As String
     Dim file_char_realm As String
-    Dim regionstr As String
+    Dim char_url As String
 
     ''' <summary>
     ''' The region set-up here repeats the region combo handler, so both must stay in step.
@@ -72,7 +72,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboRegion.SelectedIndexChanged
+    Private Sub comboRegion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboRegion.SelectedIndexChanged
         If Me.comboRegion.SelectedIndex = 0 Then
             Me.comboEU.Visible = True
             Me.comboUSA.Visible = False
@@ -152,7 +152,7 @@ Public Class Form1
             End If
 
             'sets image for class
-            Dim s As String
+            Dim class_url As String
             Dim str_class As String
             If character.CharacterClass = WoWArmoryParser.ClassEnum.Druid Then
                 str_class = "druid.jpg"
@@ -179,21 +179,21 @@ Public Class Form1
 
 
             'sets class images
-            Dim c As String
+            Dim race_url As String
             ' Image URLs always use the EU host, whatever the region.
-            s = "http://eu.wowarmory.com/_images/icons/class/" & character.CharacterClass & ".gif"
+            class_url = "http://eu.wowarmory.com/_images/icons/class/" & character.CharacterClass & ".gif"
             ' Concatenating an enum with & writes its numeric value, so gender 0, race 1 and class
             ' 1 give "0-1-1.gif". Label5 below uses ToString and so shows the name.
-            c = "http://eu.wowarmory.com/_images/portraits/wow-default/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
+            race_url = "http://eu.wowarmory.com/_images/portraits/wow-default/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
             ' Portrait folder by level: 70 to 79 use wow-70, 80 and above use wow-80, and all
             ' lower levels use wow-default.
             If character.Level >= 70 And character.Level <= 79 Then
-                c = "http://eu.wowarmory.com/_images/portraits/wow-70/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
+                race_url = "http://eu.wowarmory.com/_images/portraits/wow-70/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
             ElseIf character.Level >= 80 Then
-                c = "http://eu.wowarmory.com/_images/portraits/wow-80/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
+                race_url = "http://eu.wowarmory.com/_images/portraits/wow-80/" & character.Gender & "-" & character.Race & "-" & character.CharacterClass & ".gif"
             End If
-            Me.picClass.ImageLocation = s
-            Me.picRace.ImageLocation = c
+            Me.picClass.ImageLocation = class_url
+            Me.picRace.ImageLocation = race_url
 
             'sets image for race
             Label5.Text = character.Race.ToString
@@ -483,8 +483,7 @@ Public Class Form1
     ''' </summary>
     Private Sub comboArmour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboArmour.SelectedIndexChanged
 
-        Dim j As Integer = 0
-        j = Me.comboArmour.SelectedIndex
+        Dim j As Integer = Me.comboArmour.SelectedIndex
 
         Me.picArmor.ImageLocation = weap_icon(j)
         Me.WebBrowser2.Navigate("http://wow.allakhazam.com/ihtml?" & weap_id(j))
@@ -497,32 +496,32 @@ Public Class Form1
     Sub create_html(ByVal realm As String, ByVal ch_name As String, ByVal server As Integer)
         'creates html page to show the characters profile
         Dim i As Short
-        Dim webs(12) As String
+        Dim docsArray(12) As String
 
-        Dim myholder As New StreamWriter(Application.StartupPath + "\character-create.html")
+        Dim writer As New StreamWriter(Application.StartupPath + "\character-create.html")
 
 
         If server = 1 Then
-            regionstr = "http://www.wowarmory.com/character-model-embed.xml?r=" + Trim(realm) + "&cn=" + Trim(ch_name) + "&rhtml=true"
+            char_url = "http://www.wowarmory.com/character-model-embed.xml?r=" + Trim(realm) + "&cn=" + Trim(ch_name) + "&rhtml=true"
         ElseIf server = 0 Then
-            regionstr = "http://eu.wowarmory.com/character-model-embed.xml?r=" + Trim(realm) + "&cn=" + Trim(ch_name) + "&rhtml=true"
+            char_url = "http://eu.wowarmory.com/character-model-embed.xml?r=" + Trim(realm) + "&cn=" + Trim(ch_name) + "&rhtml=true"
         End If
 
-        webs(0) = "<html>"
-        webs(1) = "<head>"
-        webs(2) = "<title></title>"
-        webs(3) = "<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"""
-        webs(4) = "</head>"
-        webs(5) = "<body bgcolor=""Black"">"
-        webs(6) = "<iframe src=""" + regionstr + """ scrolling=""no"" height=""588"" width=""321"" frameborder=""0""></iframe>"
-        webs(7) = "</body>"
-        webs(8) = "</html>"
+        docsArray(0) = "<html>"
+        docsArray(1) = "<head>"
+        docsArray(2) = "<title></title>"
+        docsArray(3) = "<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"""
+        docsArray(4) = "</head>"
+        docsArray(5) = "<body bgcolor=""Black"">"
+        docsArray(6) = "<iframe src=""" + char_url + """ scrolling=""no"" height=""588"" width=""321"" frameborder=""0""></iframe>"
+        docsArray(7) = "</body>"
+        docsArray(8) = "</html>"
 
-        ' Only webs(0) to webs(8) are filled and written.
+        ' Only docsArray(0) to docsArray(8) are filled and written.
         For i = 0 To 8
-            myholder.WriteLine(webs(i))
+            writer.WriteLine(docsArray(i))
         Next
-        myholder.Close()
+        writer.Close()
         ' WebBrowser1 sits at x 852, so it can be seen only when CheckBox1 widens the form.
         Me.WebBrowser1.Navigate(Application.StartupPath + "\character-create.html")
 
@@ -562,11 +561,11 @@ Public Class Form1
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         load_sheet = False
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim f1 As New StreamReader(OpenFileDialog1.FileName)
-            file_char_name = Trim(f1.ReadLine)
-            file_char_region = Trim(f1.ReadLine)
-            file_char_realm = Trim(f1.ReadLine)
-            f1.Close()
+            Dim reader As New StreamReader(OpenFileDialog1.FileName)
+            file_char_name = Trim(reader.ReadLine)
+            file_char_region = Trim(reader.ReadLine)
+            file_char_realm = Trim(reader.ReadLine)
+            reader.Close()
 
             ' clear() has to run before the combos are restored, since it resets their indices and
             ' blanks the name.
@@ -612,11 +611,11 @@ Public Class Form1
         End If
 
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim f1 As New StreamWriter(SaveFileDialog1.FileName, False)
-            f1.WriteLine(Trim(file_char_name))
-            f1.WriteLine(Trim(file_char_region))
-            f1.WriteLine(Trim(file_char_realm))
-            f1.Close()
+            Dim writer As New StreamWriter(SaveFileDialog1.FileName, False)
+            writer.WriteLine(Trim(file_char_name))
+            writer.WriteLine(Trim(file_char_region))
+            writer.WriteLine(Trim(file_char_realm))
+            writer.Close()
         End If
 
     End Sub
